@@ -20,8 +20,9 @@ Public Class Form2Tests
         Dim check = CType(options.Controls(box), CheckBox)
         Assert.Equal({site & " Ads are now blocked."}, Run(Sub() check.Checked = True, Function() True))
         Assert.StartsWith(File.ReadAllText("blank.txt"), File.ReadAllText(Hosts))
-        Assert.Equal(count, Added().Length)
-        Assert.Equal(last, Added().Last())
+        Dim entries = Added()
+        Assert.Equal(count, entries.Length)
+        Assert.Equal(last, entries.Last())
     End Sub
 
     <Fact>
