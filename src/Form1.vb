@@ -11,22 +11,22 @@ Public Class Form1
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        ' The source is read from the program's folder. FileCopy overwrites the existing hosts
+        ' file, and runs first so that a failed copy starts no bar.
+        FileCopy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "list.txt"), "c:\windows\system32\drivers\etc\hosts")
         Timer1.Enabled = True
         ' The other button stays disabled until this run ends, so only one timer advances the
         ' shared bar at a time.
         Button2.Enabled = False
-        ' The relative source path resolves against the current working directory. FileCopy
-        ' overwrites the existing hosts file.
-        FileCopy("list.txt", "c:\windows\system32\drivers\etc\hosts")
         Label2.ForeColor = System.Drawing.Color.LimeGreen
         Label2.Text = "You are currently PROTECTED against ads. " & vbNewLine & vbNewLine & "You are now blocking over 19,000 ads." & vbNewLine & " " & vbNewLine & "Thank you for using the ElneNo Ad Blocker."
 
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        FileCopy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "blank.txt"), "c:\windows\system32\drivers\etc\hosts")
         Timer2.Enabled = True
         Button1.Enabled = False
-        FileCopy("blank.txt", "c:\windows\system32\drivers\etc\hosts")
         Label2.ForeColor = System.Drawing.Color.Red
         Label2.Text = "You are currently NOT protected against ads." & vbNewLine & vbNewLine & vbNewLine & "Thank you for using the ElneNo Ad Blocker."
 

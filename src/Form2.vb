@@ -31,29 +31,35 @@ Public Class Form2
         ' This restore has to run before the re-append blocks below. Run after them, it would
         ' erase the entries they just wrote.
         If Not CheckBox2.Checked Then
-            ' list.txt is a relative path, so it is resolved against the process's current
-            ' directory. FileCopy replaces the whole hosts file with it.
-            FileCopy("list.txt", "c:\windows\system32\drivers\etc\hosts")
+            ' list.txt is read from the program's folder. FileCopy replaces the whole hosts file
+            ' with it.
+            FileCopy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "list.txt"), "c:\windows\system32\drivers\etc\hosts")
             MsgBox("HULU Ads are not blocked.", MsgBoxStyle.Information, "ElneNo")
             'this will unblock everything by resetting to default hosts file, rather than unblocking only HULU
         End If
 
         ' Google
 
-        If CheckBox1.Checked Then ' block
-            ' This runs whether the HULU box was just checked or cleared. So checking HULU while
-            ' YouTube is checked appends these entries again.
+        If CheckBox1.Checked AndAlso Not CheckBox2.Checked Then ' block
+            ' This runs only after the restore above, so checking HULU while YouTube is checked
+            ' does not append these entries again.
             Dim sFile As String = "C:\Windows\system32\drivers\etc\hosts"
             If File.Exists(sFile) Then
                 Dim sw As New StreamWriter(sFile, True)
                 sw.Write(vbCrLf & "127.0.0.1  Doubleclick.net")
                 sw.Write(vbCrLf & "127.0.0.1  Googlesyndication.com")
+                sw.Write(vbCrLf & "127.0.0.1  *.Googlesyndication.com")
+                sw.Write(vbCrLf & "127.0.0.1  *.doubleclick.net")
+                sw.Write(vbCrLf & "127.0.0.1  s0.2mdn.net/*")
+                sw.Write(vbCrLf & "127.0.0.1  *pagead*")
+                sw.Write(vbCrLf & "127.0.0.1  *googlesyndication*")
+                sw.Write(vbCrLf & "127.0.0.1  *doubleclick.net*")
                 sw.Close()
             End If
 
         End If
 
-        If CheckBox3.Checked Then
+        If CheckBox3.Checked AndAlso Not CheckBox2.Checked Then
             Dim sFile2 As String = "C:\Windows\system32\drivers\etc\hosts"
             If File.Exists(sFile2) Then
                 Dim sw2 As New StreamWriter(sFile2, True)
@@ -104,13 +110,13 @@ Public Class Form2
         ' This must come before the re-append blocks below, which rebuild the other boxes' entries
         ' on the restored file.
         If Not CheckBox1.Checked Then
-            FileCopy("list.txt", "c:\windows\system32\drivers\etc\hosts")
+            FileCopy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "list.txt"), "c:\windows\system32\drivers\etc\hosts")
             MsgBox("YouTube Ads are not blocked.", MsgBoxStyle.Information, "ElneNo")
         End If
 
         ' HULU
 
-        If CheckBox2.Checked Then ' block
+        If CheckBox2.Checked AndAlso Not CheckBox1.Checked Then ' block
             Dim sFile As String = "C:\Windows\system32\drivers\etc\hosts"
             If File.Exists(sFile) Then
                 Dim sw As New StreamWriter(sFile, True)
@@ -124,7 +130,7 @@ Public Class Form2
 
         End If
 
-        If CheckBox3.Checked Then ' AdSense
+        If CheckBox3.Checked AndAlso Not CheckBox1.Checked Then ' AdSense
             Dim sFile As String = "C:\Windows\system32\drivers\etc\hosts"
             If File.Exists(sFile) Then
                 Dim sw As New StreamWriter(sFile, True)
@@ -185,13 +191,13 @@ Public Class Form2
         ' Same ordering rule as the other handlers: restore first, then re-append the entries for
         ' boxes still checked.
         If Not CheckBox3.Checked Then
-            FileCopy("list.txt", "c:\windows\system32\drivers\etc\hosts")
+            FileCopy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "list.txt"), "c:\windows\system32\drivers\etc\hosts")
             MsgBox("Google Ads are not blocked.", MsgBoxStyle.Information, "ElneNo")
         End If
 
         ' HULU
 
-        If CheckBox2.Checked Then ' block
+        If CheckBox2.Checked AndAlso Not CheckBox3.Checked Then ' block
             Dim sFile As String = "C:\Windows\system32\drivers\etc\hosts"
             If File.Exists(sFile) Then
                 Dim sw As New StreamWriter(sFile, True)
@@ -205,12 +211,18 @@ Public Class Form2
 
         End If
 
-        If CheckBox1.Checked Then ' YouTube
+        If CheckBox1.Checked AndAlso Not CheckBox3.Checked Then ' YouTube
             Dim sFile As String = "C:\Windows\system32\drivers\etc\hosts"
             If File.Exists(sFile) Then
                 Dim sw As New StreamWriter(sFile, True)
                 sw.Write(vbCrLf & "127.0.0.1  Doubleclick.net")
                 sw.Write(vbCrLf & "127.0.0.1  Googlesyndication.com")
+                sw.Write(vbCrLf & "127.0.0.1  *.Googlesyndication.com")
+                sw.Write(vbCrLf & "127.0.0.1  *.doubleclick.net")
+                sw.Write(vbCrLf & "127.0.0.1  s0.2mdn.net/*")
+                sw.Write(vbCrLf & "127.0.0.1  *pagead*")
+                sw.Write(vbCrLf & "127.0.0.1  *googlesyndication*")
+                sw.Write(vbCrLf & "127.0.0.1  *doubleclick.net*")
                 sw.Close()
             End If
 

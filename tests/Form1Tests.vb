@@ -42,6 +42,23 @@ Public Class Form1Tests
         Assert.Equal(0, main.ProgressBar1.Value)
     End Sub
 
+    <Theory>
+    <InlineData(True, "list.txt")>
+    <InlineData(False, "blank.txt")>
+    Public Sub ActionWhoseCopyFailsRunsNoBar(block As Boolean, source As String)
+        Dim main As New Form1
+        main.Show()
+        Dim action = If(block, main.Button1, main.Button2)
+        File.Move(source, source & ".away")
+        Try
+            Assert.ThrowsAny(Of IOException)(Sub() action.PerformClick())
+        Finally
+            File.Move(source & ".away", source)
+        End Try
+        Assert.False(main.Timer1.Enabled OrElse main.Timer2.Enabled)
+        Assert.True(main.Button1.Enabled AndAlso main.Button2.Enabled)
+    End Sub
+
     <Fact>
     Public Sub HelpAndUpdateOpenTheirPages()
         File.Delete("browser.log")

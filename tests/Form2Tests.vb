@@ -25,14 +25,19 @@ Public Class Form2Tests
         Assert.Equal(last, entries.Last())
     End Sub
 
-    <Fact>
-    Public Sub ClearingABoxRestoresListAndReappendsTheOthers()
+    <Theory>
+    <InlineData("CheckBox2", "CheckBox1", "YouTube")>
+    <InlineData("CheckBox1", "CheckBox2", "HULU")>
+    <InlineData("CheckBox1", "CheckBox3", "Google")>
+    Public Sub ClearingABoxRestoresListAndReappendsTheOthers(kept As String, cleared As String, site As String)
         File.Copy("blank.txt", Hosts, True)
-        Run(Sub() options.CheckBox2.Checked = True, Function() True)
-        Run(Sub() options.CheckBox1.Checked = True, Function() True)
-        Assert.Equal({"YouTube Ads are not blocked."}, Run(Sub() options.CheckBox1.Checked = False, Function() True))
+        Run(Sub() CType(options.Controls(kept), CheckBox).Checked = True, Function() True)
+        Dim keptEntries = Added()
+        Dim check = CType(options.Controls(cleared), CheckBox)
+        Run(Sub() check.Checked = True, Function() True)
+        Assert.Equal({site & " Ads are not blocked."}, Run(Sub() check.Checked = False, Function() True))
         Assert.StartsWith(File.ReadAllText("list.txt"), File.ReadAllText(Hosts))
-        Assert.Equal({"127.0.0.1  Ads.hulu.com", "127.0.0.1  ll.a.hulu.com", "127.0.0.1  t2.hulu.com", "127.0.0.1  *.lightningcast.net", "127.0.0.1  track.hulu.com "}, Added())
+        Assert.Equal(keptEntries, Added())
     End Sub
 
     <Fact>
