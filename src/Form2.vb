@@ -38,7 +38,7 @@ Public Class Form2
             'this will unblock everything by resetting to default hosts file, rather than unblocking only HULU
         End If
 
-        ' Google
+        ' YouTube
 
         If CheckBox1.Checked AndAlso Not CheckBox2.Checked Then ' block
             ' This runs only after the restore above, so checking HULU while YouTube is checked
